@@ -13,7 +13,7 @@ Public Class Phaser
     Const SND_FILENAME As Int32 = &H20000
 
     Public Declare Function PlaySound Lib "coredll.dll" _
-    (ByVal pszSound As String, ByVal hMod As IntPtr, ByVal fdwSound As Int32) As Int32
+    (<MarshalAs(UnmanagedType.LPWStr)> ByVal pszSound As String, ByVal hMod As IntPtr, ByVal fdwSound As Int32) As Int32
 
     Public Sub New()
         MyBase.New()
