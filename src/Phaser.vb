@@ -97,7 +97,8 @@ Public Class Phaser
     ''' <summary>
     ''' Arrow keys jump between bands instead of single steps. Up goes 1-3 to 4, 4-5 to 6, 6-10 to
     ''' 11 and 11-15 to 16. Down goes 2-3 to 1, 4-5 to 3, 6-10 to 5 and 11-16 to 10. KeyPreview is
-    ''' set on the form, so these keys arrive even when a button has focus. Power is not checked
+    ''' set on the form and ProcessDialogKey lets them through, so these keys arrive even when a
+    ''' button has focus. Power is not checked
     ''' here, so the level can change while off, but Reload still shows the deactivated state.
     ''' </summary>
     Sub Phaser_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
@@ -215,6 +216,12 @@ Public Class Phaser
         End If
 
     End Sub
+
+    ' Up and Down are not used to move the focus, so that they reach Phaser_KeyDown.
+    Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
+        If keyData = Keys.Up Or keyData = Keys.Down Then Return False
+        Return MyBase.ProcessDialogKey(keyData)
+    End Function
 
 
     Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
