@@ -7,12 +7,12 @@ Public Class JobTests
         My.Forms.Phaser = Nothing
         Dim form As Phaser = My.Forms.Phaser
         AddHandler form.Shown, Sub()
-                                   seen = form.Text & "|" & form.Menu.MenuItems(0).Text & "|" & form.Menu.MenuItems(1).Text & "|" & form.StatusBar1.Text
+                                   seen = form.Text & "|" & form.Menu.MenuItems(0).Text & "|" & form.Menu.MenuItems(1).Text & "|" & form.StatusBar1.Text &
+                                          "|" & (form.powerDown.Visible And form.powerUp.Visible And form.fire.Visible)
                                    form.Close()
                                End Sub
         Phaser.Main()
-        Assert.Equal("ST Phaser|On/Off|About|Phaser Deactivated", seen)
-        Assert.Equal({"powerDown", "powerUp", "fire"}, {form.powerDown.Name, form.powerUp.Name, form.fire.Name})
+        Assert.Equal("ST Phaser|On/Off|About|Phaser Deactivated|True", seen)
     End Sub
 
     <Fact>
