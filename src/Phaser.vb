@@ -285,8 +285,6 @@ Public Class Phaser
     Private Sub fire_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles fire.Click
 
-        Dim aString As String
-
         If power = False Then
             StatusBar1.Text = "Phaser Deactivated"
         Else
@@ -294,15 +292,11 @@ Public Class Phaser
             ' Levels 1 to 3 are the stun levels and use the stun sound. Every level from 4 up uses
             ' the kill sound.
             If powerLevel < 4 Then
-                aString = "/Program Files/ST Apps/sounds/Stunsnd.wav"
-
                 ' Without SND_ASYNC the call plays synchronously and returns only when the sound
                 ' ends, so the form does not respond until then.
-                PlaySound(aString, System.IntPtr.Zero, SND_FILENAME)
+                PlaySound("/Program Files/ST Apps/sounds/Stunsnd.wav", System.IntPtr.Zero, SND_FILENAME)
             Else
-                aString = "/Program Files/ST Apps/sounds/Killsnd.wav"
-
-                PlaySound(aString, System.IntPtr.Zero, SND_FILENAME)
+                PlaySound("/Program Files/ST Apps/sounds/Killsnd.wav", System.IntPtr.Zero, SND_FILENAME)
             End If
         End If
 
