@@ -230,8 +230,8 @@ Public Class Phaser
 
     Sub onOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles onOff.Click
-        ' A null sound name with no flags stops any sound still playing before power is toggled.
-        PlaySound(Nothing, System.IntPtr.Zero, 0)
+        ' A null sound name stops any sound still playing before power is toggled.
+        PlaySound(Nothing, System.IntPtr.Zero, SND_SYNC)
 
         If power = False Then
             power = True
