@@ -1,8 +1,8 @@
-' One short test for each job in shared/jobs.md, through the program's own forms.
+' One short test for each job of the program, through the program's own forms.
 Public Class JobTests
 
     <Fact>
-    Sub J1_StartShowsThePhaserFormDeactivated()
+    Sub StartShowsThePhaserFormDeactivated()
         Dim seen As String = Nothing
         My.Forms.Phaser = Nothing
         Dim form As Phaser = My.Forms.Phaser
@@ -16,7 +16,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub J2_OnOffStopsSoundTogglesPowerAndResetsTheLevel()
+    Sub OnOffStopsSoundTogglesPowerAndResetsTheLevel()
         Dim form As Phaser = StartPhaser()
         Dim output As String = StandInOutput(Sub() form.onOff.PerformClick())
         Assert.Equal("PlaySound: stop", output.Trim())
@@ -28,7 +28,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub J3_PowerUpRaisesTheLevel()
+    Sub PowerUpRaisesTheLevel()
         Dim form As Phaser = StartPhaser()
         SwitchOnAt(form, 1)
         form.powerUp.PerformClick()
@@ -36,7 +36,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub J4_PowerDownLowersTheLevel()
+    Sub PowerDownLowersTheLevel()
         Dim form As Phaser = StartPhaser()
         SwitchOnAt(form, 4)
         form.powerDown.PerformClick()
@@ -44,7 +44,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub J5_UpAndDownKeysJumpBandsWhileAButtonHasFocus()
+    Sub UpAndDownKeysJumpBandsWhileAButtonHasFocus()
         Dim form As Phaser = StartPhaser()
         SwitchOnAt(form, 1)
         PressKey(form, Keys.Up)
@@ -54,7 +54,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub J6_FirePlaysTheStunSoundSynchronously()
+    Sub FirePlaysTheStunSoundSynchronously()
         Dim form As Phaser = StartPhaser()
         SwitchOnAt(form, 1)
         Dim output As String = StandInOutput(Sub() form.fire.PerformClick())
@@ -62,7 +62,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub J7_AboutShowsForm2AndHidesThePhaser()
+    Sub AboutShowsForm2AndHidesThePhaser()
         Dim form As Phaser = StartPhaser()
         SwitchOnAt(form, 3)
         form.help.PerformClick()
@@ -73,7 +73,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub J8_GoAndBackBringTheSamePhaserBack()
+    Sub GoAndBackBringTheSamePhaserBack()
         Dim form As Phaser = StartPhaser()
         SwitchOnAt(form, 2)
         For Each item As MenuItem In {My.Forms.Form2.MenuItem1, My.Forms.Form2.MenuItem2}
